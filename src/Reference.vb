@@ -1466,3 +1466,488 @@ Public Class GetFattureCompletedEventArgs
         End Get
     End Property
 End Class
+
+''' <summary>
+''' Proxy of the FatturaPassivaPA service. Set Url before the first call. Each operation has a
+''' synchronous method and an ...Async pair whose outcome arrives through its ...Completed event.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Web.Services.WebServiceBindingAttribute(Name:="FatturaPassivaPA", [Namespace]:="http://zalvovo.it/FatturaPassivaPA/V1.0")>  _
+Partial Public Class FatturaPassivaPA
+    Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+    
+    Private ContattoOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetVersionOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetAutorizzazioniOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetFattureOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetFattureParamOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetFattureFilterOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetFatturaOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetFatturaDisinbustataOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetEsitoOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private CreaEsitoCommittenteOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private CreaEsitoCommittenteSingolaFatturaOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private SetProtocolloOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private SetProtocolloSezionaleOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private SetDatiProtocolloOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private SetDatiProtocolloLottoInteroOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private SetDatiRegistrazioneOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private ResetDataOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    Public Event ContattoCompleted As ContattoCompletedEventHandler
+    
+    Public Event GetVersionCompleted As GetVersionCompletedEventHandler
+    
+    Public Event GetAutorizzazioniCompleted As GetAutorizzazioniCompletedEventHandler
+    
+    Public Event GetFattureCompleted As GetFattureCompletedEventHandler
+    
+    Public Event GetFattureParamCompleted As GetFattureParamCompletedEventHandler
+    
+    Public Event GetFattureFilterCompleted As GetFattureFilterCompletedEventHandler
+    
+    Public Event GetFatturaCompleted As GetFatturaCompletedEventHandler
+    
+    Public Event GetFatturaDisinbustataCompleted As GetFatturaDisinbustataCompletedEventHandler
+    
+    Public Event GetEsitoCompleted As GetEsitoCompletedEventHandler
+    
+    Public Event CreaEsitoCommittenteCompleted As CreaEsitoCommittenteCompletedEventHandler
+    
+    Public Event CreaEsitoCommittenteSingolaFatturaCompleted As CreaEsitoCommittenteSingolaFatturaCompletedEventHandler
+    
+    Public Event SetProtocolloCompleted As SetProtocolloCompletedEventHandler
+    
+    Public Event SetProtocolloSezionaleCompleted As SetProtocolloSezionaleCompletedEventHandler
+    
+    Public Event SetDatiProtocolloCompleted As SetDatiProtocolloCompletedEventHandler
+    
+    Public Event SetDatiProtocolloLottoInteroCompleted As SetDatiProtocolloLottoInteroCompletedEventHandler
+    
+    Public Event SetDatiRegistrazioneCompleted As SetDatiRegistrazioneCompletedEventHandler
+    
+    Public Event ResetDataCompleted As ResetDataCompletedEventHandler
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/Contatto", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub Contatto(<System.Xml.Serialization.XmlElementAttribute("ContattoResult"), System.Runtime.InteropServices.OutAttribute()> ByRef ContattoResult As Boolean, <System.Xml.Serialization.XmlIgnoreAttribute(), System.Runtime.InteropServices.OutAttribute()> ByRef ContattoResultSpecified As Boolean)
+        Dim results() As Object = Me.Invoke("Contatto", New Object(-1) {})
+        ContattoResult = CType(results(0),Boolean)
+        ContattoResultSpecified = CType(results(1),Boolean)
+    End Sub
+    
+    Public Overloads Sub ContattoAsync()
+        Me.ContattoAsync(Nothing)
+    End Sub
+    
+    Public Overloads Sub ContattoAsync(ByVal userState As Object)
+        If (Me.ContattoOperationCompleted Is Nothing) Then
+            Me.ContattoOperationCompleted = AddressOf Me.OnContattoOperationCompleted
+        End If
+        Me.InvokeAsync("Contatto", New Object(-1) {}, Me.ContattoOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnContattoOperationCompleted(ByVal arg As Object)
+        If (Not (Me.ContattoCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent ContattoCompleted(Me, New ContattoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetVersion", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetVersion() As <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> String
+        Dim results() As Object = Me.Invoke("GetVersion", New Object(-1) {})
+        Return CType(results(0),String)
+    End Function
+    
+    Public Overloads Sub GetVersionAsync()
+        Me.GetVersionAsync(Nothing)
+    End Sub
+    
+    Public Overloads Sub GetVersionAsync(ByVal userState As Object)
+        If (Me.GetVersionOperationCompleted Is Nothing) Then
+            Me.GetVersionOperationCompleted = AddressOf Me.OnGetVersionOperationCompleted
+        End If
+        Me.InvokeAsync("GetVersion", New Object(-1) {}, Me.GetVersionOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetVersionOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetVersionCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetVersionCompleted(Me, New GetVersionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetAutorizzazioni", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetAutorizzazioni() As <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> Autorizzazione
+        Dim results() As Object = Me.Invoke("GetAutorizzazioni", New Object(-1) {})
+        Return CType(results(0),Autorizzazione)
+    End Function
+    
+    Public Overloads Sub GetAutorizzazioniAsync()
+        Me.GetAutorizzazioniAsync(Nothing)
+    End Sub
+    
+    Public Overloads Sub GetAutorizzazioniAsync(ByVal userState As Object)
+        If (Me.GetAutorizzazioniOperationCompleted Is Nothing) Then
+            Me.GetAutorizzazioniOperationCompleted = AddressOf Me.OnGetAutorizzazioniOperationCompleted
+        End If
+        Me.InvokeAsync("GetAutorizzazioni", New Object(-1) {}, Me.GetAutorizzazioniOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetAutorizzazioniOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetAutorizzazioniCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetAutorizzazioniCompleted(Me, New GetAutorizzazioniCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetFatture", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetFatture(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal request As GetFattureRequest) As <System.Xml.Serialization.XmlArrayAttribute(IsNullable:=true), System.Xml.Serialization.XmlArrayItemAttribute([Namespace]:="http://zalvovo.it/FatturaPassivaPA/DTO/V1.0")> DatiFattura()
+        Dim results() As Object = Me.Invoke("GetFatture", New Object() {request})
+        Return CType(results(0),DatiFattura())
+    End Function
+    
+    Public Overloads Sub GetFattureAsync(ByVal request As GetFattureRequest)
+        Me.GetFattureAsync(request, Nothing)
+    End Sub
+    
+    Public Overloads Sub GetFattureAsync(ByVal request As GetFattureRequest, ByVal userState As Object)
+        If (Me.GetFattureOperationCompleted Is Nothing) Then
+            Me.GetFattureOperationCompleted = AddressOf Me.OnGetFattureOperationCompleted
+        End If
+        Me.InvokeAsync("GetFatture", New Object() {request}, Me.GetFattureOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetFattureOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetFattureCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetFattureCompleted(Me, New GetFattureCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetFattureParam", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetFattureParam(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal codiceUfficio As String, ByVal dataInizio As Date, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal dataInizioSpecified As Boolean, ByVal dataFine As Date, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal dataFineSpecified As Boolean) As <System.Xml.Serialization.XmlArrayAttribute(IsNullable:=true), System.Xml.Serialization.XmlArrayItemAttribute([Namespace]:="http://zalvovo.it/FatturaPassivaPA/DTO/V1.0")> DatiFattura()
+        Dim results() As Object = Me.Invoke("GetFattureParam", New Object() {codiceUfficio, dataInizio, dataInizioSpecified, dataFine, dataFineSpecified})
+        Return CType(results(0),DatiFattura())
+    End Function
+    
+    Public Overloads Sub GetFattureParamAsync(ByVal codiceUfficio As String, ByVal dataInizio As Date, ByVal dataInizioSpecified As Boolean, ByVal dataFine As Date, ByVal dataFineSpecified As Boolean)
+        Me.GetFattureParamAsync(codiceUfficio, dataInizio, dataInizioSpecified, dataFine, dataFineSpecified, Nothing)
+    End Sub
+    
+    Public Overloads Sub GetFattureParamAsync(ByVal codiceUfficio As String, ByVal dataInizio As Date, ByVal dataInizioSpecified As Boolean, ByVal dataFine As Date, ByVal dataFineSpecified As Boolean, ByVal userState As Object)
+        If (Me.GetFattureParamOperationCompleted Is Nothing) Then
+            Me.GetFattureParamOperationCompleted = AddressOf Me.OnGetFattureParamOperationCompleted
+        End If
+        Me.InvokeAsync("GetFattureParam", New Object() {codiceUfficio, dataInizio, dataInizioSpecified, dataFine, dataFineSpecified}, Me.GetFattureParamOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetFattureParamOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetFattureParamCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetFattureParamCompleted(Me, New GetFattureParamCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetFattureFilter", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetFattureFilter(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal codiceUfficio As String, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal filtro As GetFattureRequest) As <System.Xml.Serialization.XmlArrayAttribute(IsNullable:=true), System.Xml.Serialization.XmlArrayItemAttribute([Namespace]:="http://zalvovo.it/FatturaPassivaPA/DTO/V1.0")> DatiFattura()
+        Dim results() As Object = Me.Invoke("GetFattureFilter", New Object() {codiceUfficio, filtro})
+        Return CType(results(0),DatiFattura())
+    End Function
+    
+    Public Overloads Sub GetFattureFilterAsync(ByVal codiceUfficio As String, ByVal filtro As GetFattureRequest)
+        Me.GetFattureFilterAsync(codiceUfficio, filtro, Nothing)
+    End Sub
+    
+    Public Overloads Sub GetFattureFilterAsync(ByVal codiceUfficio As String, ByVal filtro As GetFattureRequest, ByVal userState As Object)
+        If (Me.GetFattureFilterOperationCompleted Is Nothing) Then
+            Me.GetFattureFilterOperationCompleted = AddressOf Me.OnGetFattureFilterOperationCompleted
+        End If
+        Me.InvokeAsync("GetFattureFilter", New Object() {codiceUfficio, filtro}, Me.GetFattureFilterOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetFattureFilterOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetFattureFilterCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetFattureFilterCompleted(Me, New GetFattureFilterCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetFattura", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetFattura(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean) As <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> Fattura
+        Dim results() As Object = Me.Invoke("GetFattura", New Object() {idSdi, idSdiSpecified})
+        Return CType(results(0),Fattura)
+    End Function
+    
+    Public Overloads Sub GetFatturaAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean)
+        Me.GetFatturaAsync(idSdi, idSdiSpecified, Nothing)
+    End Sub
+    
+    Public Overloads Sub GetFatturaAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal userState As Object)
+        If (Me.GetFatturaOperationCompleted Is Nothing) Then
+            Me.GetFatturaOperationCompleted = AddressOf Me.OnGetFatturaOperationCompleted
+        End If
+        Me.InvokeAsync("GetFattura", New Object() {idSdi, idSdiSpecified}, Me.GetFatturaOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetFatturaOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetFatturaCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetFatturaCompleted(Me, New GetFatturaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetFatturaDisinbustata", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetFatturaDisinbustata(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean) As <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> Fattura
+        Dim results() As Object = Me.Invoke("GetFatturaDisinbustata", New Object() {idSdi, idSdiSpecified})
+        Return CType(results(0),Fattura)
+    End Function
+    
+    Public Overloads Sub GetFatturaDisinbustataAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean)
+        Me.GetFatturaDisinbustataAsync(idSdi, idSdiSpecified, Nothing)
+    End Sub
+    
+    Public Overloads Sub GetFatturaDisinbustataAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal userState As Object)
+        If (Me.GetFatturaDisinbustataOperationCompleted Is Nothing) Then
+            Me.GetFatturaDisinbustataOperationCompleted = AddressOf Me.OnGetFatturaDisinbustataOperationCompleted
+        End If
+        Me.InvokeAsync("GetFatturaDisinbustata", New Object() {idSdi, idSdiSpecified}, Me.GetFatturaDisinbustataOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetFatturaDisinbustataOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetFatturaDisinbustataCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetFatturaDisinbustataCompleted(Me, New GetFatturaDisinbustataCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/GetEsito", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetEsito(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal idEsito As String) As <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary", IsNullable:=true)> Byte()
+        Dim results() As Object = Me.Invoke("GetEsito", New Object() {idEsito})
+        Return CType(results(0),Byte())
+    End Function
+    
+    Public Overloads Sub GetEsitoAsync(ByVal idEsito As String)
+        Me.GetEsitoAsync(idEsito, Nothing)
+    End Sub
+    
+    Public Overloads Sub GetEsitoAsync(ByVal idEsito As String, ByVal userState As Object)
+        If (Me.GetEsitoOperationCompleted Is Nothing) Then
+            Me.GetEsitoOperationCompleted = AddressOf Me.OnGetEsitoOperationCompleted
+        End If
+        Me.InvokeAsync("GetEsito", New Object() {idEsito}, Me.GetEsitoOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetEsitoOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetEsitoCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetEsitoCompleted(Me, New GetEsitoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/CreaEsitoCommittente", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub CreaEsitoCommittente(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean, ByVal esito As TipoEsitoCommittenteEnum, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal esitoSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal descrizione As String)
+        Me.Invoke("CreaEsitoCommittente", New Object() {idSdi, idSdiSpecified, esito, esitoSpecified, descrizione})
+    End Sub
+    
+    Public Overloads Sub CreaEsitoCommittenteAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal esito As TipoEsitoCommittenteEnum, ByVal esitoSpecified As Boolean, ByVal descrizione As String)
+        Me.CreaEsitoCommittenteAsync(idSdi, idSdiSpecified, esito, esitoSpecified, descrizione, Nothing)
+    End Sub
+    
+    Public Overloads Sub CreaEsitoCommittenteAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal esito As TipoEsitoCommittenteEnum, ByVal esitoSpecified As Boolean, ByVal descrizione As String, ByVal userState As Object)
+        If (Me.CreaEsitoCommittenteOperationCompleted Is Nothing) Then
+            Me.CreaEsitoCommittenteOperationCompleted = AddressOf Me.OnCreaEsitoCommittenteOperationCompleted
+        End If
+        Me.InvokeAsync("CreaEsitoCommittente", New Object() {idSdi, idSdiSpecified, esito, esitoSpecified, descrizione}, Me.CreaEsitoCommittenteOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnCreaEsitoCommittenteOperationCompleted(ByVal arg As Object)
+        If (Not (Me.CreaEsitoCommittenteCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent CreaEsitoCommittenteCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/CreaEsitoCommittenteSingolaFattura", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub CreaEsitoCommittenteSingolaFattura(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroFattura As String, ByVal esito As TipoEsitoCommittenteEnum, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal esitoSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal descrizione As String)
+        Me.Invoke("CreaEsitoCommittenteSingolaFattura", New Object() {idSdi, idSdiSpecified, numeroFattura, esito, esitoSpecified, descrizione})
+    End Sub
+    
+    Public Overloads Sub CreaEsitoCommittenteSingolaFatturaAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal esito As TipoEsitoCommittenteEnum, ByVal esitoSpecified As Boolean, ByVal descrizione As String)
+        Me.CreaEsitoCommittenteSingolaFatturaAsync(idSdi, idSdiSpecified, numeroFattura, esito, esitoSpecified, descrizione, Nothing)
+    End Sub
+    
+    Public Overloads Sub CreaEsitoCommittenteSingolaFatturaAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal esito As TipoEsitoCommittenteEnum, ByVal esitoSpecified As Boolean, ByVal descrizione As String, ByVal userState As Object)
+        If (Me.CreaEsitoCommittenteSingolaFatturaOperationCompleted Is Nothing) Then
+            Me.CreaEsitoCommittenteSingolaFatturaOperationCompleted = AddressOf Me.OnCreaEsitoCommittenteSingolaFatturaOperationCompleted
+        End If
+        Me.InvokeAsync("CreaEsitoCommittenteSingolaFattura", New Object() {idSdi, idSdiSpecified, numeroFattura, esito, esitoSpecified, descrizione}, Me.CreaEsitoCommittenteSingolaFatturaOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnCreaEsitoCommittenteSingolaFatturaOperationCompleted(ByVal arg As Object)
+        If (Not (Me.CreaEsitoCommittenteSingolaFatturaCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent CreaEsitoCommittenteSingolaFatturaCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/SetProtocollo", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub SetProtocollo(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroFattura As String, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroProtocollo As String)
+        Me.Invoke("SetProtocollo", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroProtocollo})
+    End Sub
+    
+    Public Overloads Sub SetProtocolloAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroProtocollo As String)
+        Me.SetProtocolloAsync(idSdi, idSdiSpecified, numeroFattura, numeroProtocollo, Nothing)
+    End Sub
+    
+    Public Overloads Sub SetProtocolloAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroProtocollo As String, ByVal userState As Object)
+        If (Me.SetProtocolloOperationCompleted Is Nothing) Then
+            Me.SetProtocolloOperationCompleted = AddressOf Me.OnSetProtocolloOperationCompleted
+        End If
+        Me.InvokeAsync("SetProtocollo", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroProtocollo}, Me.SetProtocolloOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSetProtocolloOperationCompleted(ByVal arg As Object)
+        If (Not (Me.SetProtocolloCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent SetProtocolloCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/SetProtocolloSezionale", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub SetProtocolloSezionale(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroFattura As String, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroProtocollo As String, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal sezionale As String)
+        Me.Invoke("SetProtocolloSezionale", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroProtocollo, sezionale})
+    End Sub
+    
+    Public Overloads Sub SetProtocolloSezionaleAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroProtocollo As String, ByVal sezionale As String)
+        Me.SetProtocolloSezionaleAsync(idSdi, idSdiSpecified, numeroFattura, numeroProtocollo, sezionale, Nothing)
+    End Sub
+    
+    Public Overloads Sub SetProtocolloSezionaleAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroProtocollo As String, ByVal sezionale As String, ByVal userState As Object)
+        If (Me.SetProtocolloSezionaleOperationCompleted Is Nothing) Then
+            Me.SetProtocolloSezionaleOperationCompleted = AddressOf Me.OnSetProtocolloSezionaleOperationCompleted
+        End If
+        Me.InvokeAsync("SetProtocolloSezionale", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroProtocollo, sezionale}, Me.SetProtocolloSezionaleOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSetProtocolloSezionaleOperationCompleted(ByVal arg As Object)
+        If (Not (Me.SetProtocolloSezionaleCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent SetProtocolloSezionaleCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/SetDatiProtocollo", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub SetDatiProtocollo(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroFattura As String, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroProtocollo As String, ByVal dataProtocollo As Date, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal dataProtocolloSpecified As Boolean)
+        Me.Invoke("SetDatiProtocollo", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroProtocollo, dataProtocollo, dataProtocolloSpecified})
+    End Sub
+    
+    Public Overloads Sub SetDatiProtocolloAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroProtocollo As String, ByVal dataProtocollo As Date, ByVal dataProtocolloSpecified As Boolean)
+        Me.SetDatiProtocolloAsync(idSdi, idSdiSpecified, numeroFattura, numeroProtocollo, dataProtocollo, dataProtocolloSpecified, Nothing)
+    End Sub
+    
+    Public Overloads Sub SetDatiProtocolloAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroProtocollo As String, ByVal dataProtocollo As Date, ByVal dataProtocolloSpecified As Boolean, ByVal userState As Object)
+        If (Me.SetDatiProtocolloOperationCompleted Is Nothing) Then
+            Me.SetDatiProtocolloOperationCompleted = AddressOf Me.OnSetDatiProtocolloOperationCompleted
+        End If
+        Me.InvokeAsync("SetDatiProtocollo", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroProtocollo, dataProtocollo, dataProtocolloSpecified}, Me.SetDatiProtocolloOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSetDatiProtocolloOperationCompleted(ByVal arg As Object)
+        If (Not (Me.SetDatiProtocolloCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent SetDatiProtocolloCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/SetDatiProtocolloLottoIntero", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub SetDatiProtocolloLottoIntero(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroProtocollo As String, ByVal dataProtocollo As Date, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal dataProtocolloSpecified As Boolean)
+        Me.Invoke("SetDatiProtocolloLottoIntero", New Object() {idSdi, idSdiSpecified, numeroProtocollo, dataProtocollo, dataProtocolloSpecified})
+    End Sub
+    
+    Public Overloads Sub SetDatiProtocolloLottoInteroAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroProtocollo As String, ByVal dataProtocollo As Date, ByVal dataProtocolloSpecified As Boolean)
+        Me.SetDatiProtocolloLottoInteroAsync(idSdi, idSdiSpecified, numeroProtocollo, dataProtocollo, dataProtocolloSpecified, Nothing)
+    End Sub
+    
+    Public Overloads Sub SetDatiProtocolloLottoInteroAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroProtocollo As String, ByVal dataProtocollo As Date, ByVal dataProtocolloSpecified As Boolean, ByVal userState As Object)
+        If (Me.SetDatiProtocolloLottoInteroOperationCompleted Is Nothing) Then
+            Me.SetDatiProtocolloLottoInteroOperationCompleted = AddressOf Me.OnSetDatiProtocolloLottoInteroOperationCompleted
+        End If
+        Me.InvokeAsync("SetDatiProtocolloLottoIntero", New Object() {idSdi, idSdiSpecified, numeroProtocollo, dataProtocollo, dataProtocolloSpecified}, Me.SetDatiProtocolloLottoInteroOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSetDatiProtocolloLottoInteroOperationCompleted(ByVal arg As Object)
+        If (Not (Me.SetDatiProtocolloLottoInteroCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent SetDatiProtocolloLottoInteroCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/SetDatiRegistrazione", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub SetDatiRegistrazione(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroFattura As String, <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal numeroRegistrazione As String, ByVal dataRegistrazione As Date, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal dataRegistrazioneSpecified As Boolean)
+        Me.Invoke("SetDatiRegistrazione", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroRegistrazione, dataRegistrazione, dataRegistrazioneSpecified})
+    End Sub
+    
+    Public Overloads Sub SetDatiRegistrazioneAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroRegistrazione As String, ByVal dataRegistrazione As Date, ByVal dataRegistrazioneSpecified As Boolean)
+        Me.SetDatiRegistrazioneAsync(idSdi, idSdiSpecified, numeroFattura, numeroRegistrazione, dataRegistrazione, dataRegistrazioneSpecified, Nothing)
+    End Sub
+    
+    Public Overloads Sub SetDatiRegistrazioneAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal numeroFattura As String, ByVal numeroRegistrazione As String, ByVal dataRegistrazione As Date, ByVal dataRegistrazioneSpecified As Boolean, ByVal userState As Object)
+        If (Me.SetDatiRegistrazioneOperationCompleted Is Nothing) Then
+            Me.SetDatiRegistrazioneOperationCompleted = AddressOf Me.OnSetDatiRegistrazioneOperationCompleted
+        End If
+        Me.InvokeAsync("SetDatiRegistrazione", New Object() {idSdi, idSdiSpecified, numeroFattura, numeroRegistrazione, dataRegistrazione, dataRegistrazioneSpecified}, Me.SetDatiRegistrazioneOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnSetDatiRegistrazioneOperationCompleted(ByVal arg As Object)
+        If (Not (Me.SetDatiRegistrazioneCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent SetDatiRegistrazioneCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://zalvovo.it/FatturaPassivaPA/V1.0/ResetData", RequestNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", ResponseNamespace:="http://zalvovo.it/FatturaPassivaPA/V1.0", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Sub ResetData(ByVal idSdi As Long, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal idSdiSpecified As Boolean)
+        Me.Invoke("ResetData", New Object() {idSdi, idSdiSpecified})
+    End Sub
+    
+    Public Overloads Sub ResetDataAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean)
+        Me.ResetDataAsync(idSdi, idSdiSpecified, Nothing)
+    End Sub
+    
+    Public Overloads Sub ResetDataAsync(ByVal idSdi As Long, ByVal idSdiSpecified As Boolean, ByVal userState As Object)
+        If (Me.ResetDataOperationCompleted Is Nothing) Then
+            Me.ResetDataOperationCompleted = AddressOf Me.OnResetDataOperationCompleted
+        End If
+        Me.InvokeAsync("ResetData", New Object() {idSdi, idSdiSpecified}, Me.ResetDataOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnResetDataOperationCompleted(ByVal arg As Object)
+        If (Not (Me.ResetDataCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent ResetDataCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+End Class
