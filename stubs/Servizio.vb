@@ -54,6 +54,9 @@ Public Class Servizio
                 Dim richiesta As New XmlDocument
                 richiesta.Load(contesto.Request.InputStream)
                 Dim op = CType(richiesta.DocumentElement.SelectSingleNode("*[local-name()='Body']/*"), XmlElement)
+                If op.NamespaceURI <> SVC OrElse contesto.Request.Headers("SOAPAction") <> """" & SVC & "/" & op.LocalName & """" Then
+                    Throw New ApplicationException("SOAPAction o namespace errato per " & op.LocalName)
+                End If
                 corpo = "<" & op.LocalName & "Response xmlns=""" & SVC & """>" & Esegui(op) & "</" & op.LocalName & "Response>"
             Catch ex As Exception
                 stato = 500
