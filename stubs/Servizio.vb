@@ -85,10 +85,8 @@ Public Class Servizio
             Case "GetFattureFilter", "GetFattureParam"
                 Dim ufficio = Testo(op, "codiceUfficio")
                 Autorizza(ufficio, lettura)
-                Dim r = Filtro(op, "filtro")
-                If op.LocalName = "GetFattureParam" Then
-                    r = New GetFattureRequest With {.DataInizio = Data(op, "dataInizio"), .DataInizioSpecified = True, .DataFine = Data(op, "dataFine"), .DataFineSpecified = True}
-                End If
+                Dim r = If(op.LocalName = "GetFattureFilter", Filtro(op, "filtro"),
+                    New GetFattureRequest With {.DataInizio = Data(op, "dataInizio"), .DataInizioSpecified = True, .DataFine = Data(op, "dataFine"), .DataFineSpecified = True})
                 Return Elenco(op.LocalName & "Result", {ufficio}, r)
             Case "GetFattura", "GetFatturaDisinbustata"
                 Dim f = Trova(op, lettura)

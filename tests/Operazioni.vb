@@ -63,8 +63,8 @@ Public Class Operazioni
     End Sub
 
     <Fact>
-    Public Sub GetFattureFilter_LimitaAUnUfficio()
-        Assert.Equal({1001L, 1002L}, Ids(proxy.GetFattureFilter("UFF001", New GetFattureRequest)))
+    Public Sub GetFattureFilter_LimitaAUnUfficioEAlFiltro()
+        Assert.Equal({1002L}, Ids(proxy.GetFattureFilter("UFF001", New GetFattureRequest With {.DataInizio = #2026-02-01#, .DataInizioSpecified = True})))
     End Sub
 
     <Fact>
