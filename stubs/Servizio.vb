@@ -227,8 +227,7 @@ Public Class Servizio
     Private Shared Function Filtro(op As XmlElement, nome As String) As GetFattureRequest
         Dim e = op(nome, SVC)
         If e Is Nothing Then Return New GetFattureRequest
-        Dim lettore As New XmlSerializer(GetType(GetFattureRequest), New XmlRootAttribute(nome) With {.Namespace = SVC})
-        Return If(CType(lettore.Deserialize(New XmlNodeReader(e)), GetFattureRequest), New GetFattureRequest)
+        Return If(CType(Serializzatore(GetType(GetFattureRequest), nome, SVC).Deserialize(New XmlNodeReader(e)), GetFattureRequest), New GetFattureRequest)
     End Function
 
     ' The parameter's text, or Nothing when it was left out or sent as nil.
@@ -251,9 +250,19 @@ Public Class Servizio
     Private Shared Function Serializza(nome As String, ns As String, valore As Object) As String
         Dim testo As New Text.StringBuilder
         Using scrittore = XmlWriter.Create(testo, New XmlWriterSettings With {.OmitXmlDeclaration = True})
-            Dim serializzatore As New XmlSerializer(valore.GetType(), New XmlRootAttribute(nome) With {.Namespace = ns})
-            serializzatore.Serialize(scrittore, valore)
+            Serializzatore(valore.GetType(), nome, ns).Serialize(scrittore, valore)
         End Using
         Return testo.ToString()
+    End Function
+
+    ' The framework does not cache an XmlSerializer built with an XmlRootAttribute, so each one is kept here.
+    Private Shared ReadOnly serializzatori As New Dictionary(Of String, XmlSerializer)
+
+    Private Shared Function Serializzatore(tipo As Type, nome As String, ns As String) As XmlSerializer
+        Dim chiave = tipo.FullName & " " & nome & " " & ns
+        SyncLock serializzatori
+            If Not serializzatori.ContainsKey(chiave) Then serializzatori(chiave) = New XmlSerializer(tipo, New XmlRootAttribute(nome) With {.Namespace = ns})
+            Return serializzatori(chiave)
+        End SyncLock
     End Function
 End Class
